@@ -199,11 +199,10 @@ Public Class Form1
                     End If
                 End If
             Case 20
-                ' Only a crash stops Timer5 here. After a shot hit, the count wraps to 1 and the
-                ' timer keeps running.
+                ' Both a crash and a shot hit end the sequence here and stop Timer5.
+                Timer5.Enabled = False
                 If (ExplosionJoueur = True) Then
                     ExplosionJoueur = False
-                    Timer5.Enabled = False
                     Avion.Visible = True
                     AutorisationDéplacement = True
                 End If
