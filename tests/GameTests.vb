@@ -35,6 +35,14 @@ Public Class GameTests
         Next
     End Sub
 
+    ' Puts the enemy straight above the plane and shoots it.
+    Private Shared Sub ShootEnemyAbove(game As Form1)
+        game.Obstacle.Location = New Point(game.Avion.Left, game.Avion.Top - 200)
+        game.Obstacle.Visible = True
+        Press(game, Keys.Space)
+        RunOut(game.Timer2)
+    End Sub
+
     <Fact>
     Public Sub StartOpensForm1WithOnlyThePlaneShown()
         Dim app As New My.MyApplication()
@@ -128,10 +136,7 @@ Public Class GameTests
     <Fact>
     Public Sub ABulletThatMeetsTheEnemyExplodesItAndShootingComesBackAfterTheExplosion()
         Using game = NewGame()
-            game.Obstacle.Location = New Point(game.Avion.Left, game.Avion.Top - 200)
-            game.Obstacle.Visible = True
-            Press(game, Keys.Space)
-            RunOut(game.Timer2)
+            ShootEnemyAbove(game)
             Assert.False(game.Obstacle.Visible)
             Assert.True(game.Explosion.Visible)
             Assert.Equal(game.Obstacle.Location, game.Explosion.Location)
@@ -193,10 +198,7 @@ Public Class GameTests
     <Fact>
     Public Sub ACrashAfterAHitRunsItsWholeExplosion()
         Using game = NewGame()
-            game.Obstacle.Location = New Point(game.Avion.Left, game.Avion.Top - 200)
-            game.Obstacle.Visible = True
-            Press(game, Keys.Space)
-            RunOut(game.Timer2)
+            ShootEnemyAbove(game)
             RunOut(game.Timer5)
             game.Obstacle.Location = game.Avion.Location
             Press(game, Keys.Up)
