@@ -16,7 +16,7 @@ Public Class Form1
 
     Private Function CollisionContrôle(ByVal Contrôle1 As Control, ByVal Contrôle2 As Control) As Boolean 'Cette fonction renvoie VRAI s'il y a en collision entre les Deux contrôles
 
-        If Contrôle1.Bounds.IntersectsWith(Contrôle2.Bounds) Then
+        If Contrôle1.Visible And Contrôle2.Visible And Contrôle1.Bounds.IntersectsWith(Contrôle2.Bounds) Then
             Return True
         Else
             Return False
@@ -58,9 +58,8 @@ Public Class Form1
                     ' bullet and the plane at X 350, the shot starts at X 361, 30 pixels above the
                     ' plane.
                     Projectile.Location = New Point(Avion.Location.X + (Projectile.Size.Width / 3), Avion.Location.Y - 30)
-                    ' WaitToComplete returns only after the laser sound ends, so Timer2 starts and
-                    ' the shot moves only then.
-                    My.Computer.Audio.Play(My.Resources.Lazer, AudioPlayMode.WaitToComplete)
+                    ' The laser sound plays in the background, so the shot moves at once.
+                    My.Computer.Audio.Play(My.Resources.Lazer, AudioPlayMode.Background)
                     Timer2.Start()
                 End If
             End If
@@ -77,6 +76,7 @@ Public Class Form1
                 ' point.
                 Explosion.Location = New Point(Avion.Location.X, Avion.Location.Y)
                 Explosion.Visible = True
+                NumeroImageExplosion = 1
                 Timer5.Enabled = True ' Explosion
                 Avion.Location = New Point(350, 450) 'retour de l'avion au postion initiale
                 My.Computer.Audio.Play(My.Resources.Explosion, AudioPlayMode.Background)
@@ -107,6 +107,7 @@ Public Class Form1
                 ' Stopping the cooldown keeps shooting blocked until case 20 of Timer5 turns it
                 ' back on.
                 Timer1.Stop() ' pour eviter l'activation du projectile
+                NumeroImageExplosion = 1
                 Timer5.Enabled = True
                 Timer3.Interval = 2000 ' ajout de temps au temps du timer 3 donc Obstacle apparrera dans 2 seconde sauf si Timer3 Tick
                 Obstacle.Image = My.Resources.Ennemy_3_1
@@ -160,8 +161,8 @@ Public Class Form1
 
     ''' <summary>
     ''' Timer5 steps one frame per tick. Values 2 to 8 show the explosion, 9 hides it, 10 to 19
-    ''' blink the plane after a crash, and 20 ends the sequence. The count starts at 1, so the first
-    ''' tick shows frame 2.
+    ''' blink the plane after a crash, and 20 ends the sequence. Each hit or crash starts the count
+    ''' at 1, so the first tick shows frame 2.
     ''' </summary>
     Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
 

@@ -160,6 +160,21 @@ Public Class GameTests
             Assert.False(game.Timer5.Enabled)
             Press(game, Keys.Space)
             Assert.Equal(game.Avion.Top - 30, game.Projectile.Top)
+
+            ' The next hit's explosion starts from its first frame, and the bullet flies on
+            ' through the hidden enemy without hitting it again.
+            RunOut(game.Timer2)
+            Tick(game.Timer1)
+            game.Obstacle.Location = New Point(game.Avion.Left, game.Avion.Top - 200)
+            game.Obstacle.Visible = True
+            Press(game, Keys.Space)
+            Do While game.Obstacle.Visible And game.Timer2.Enabled
+                Tick(game.Timer2)
+            Loop
+            Tick(game.Timer5)
+            Tick(game.Timer2)
+            Tick(game.Timer5)
+            Assert.Equal(Colour(My.Resources.Explosion_3), Colour(game.Explosion.Image))
         End Using
     End Sub
 
@@ -168,6 +183,13 @@ Public Class GameTests
         Using game = NewGame()
             Dim crash = game.Avion.Location
             game.Obstacle.Location = crash
+            ' A hidden enemy crashes nothing.
+            Press(game, Keys.Up)
+            Press(game, Keys.Down)
+            Assert.True(game.Avion.Visible)
+            Assert.Equal(crash, game.Avion.Location)
+
+            game.Obstacle.Visible = True
             Press(game, Keys.Up)
             Assert.False(game.Avion.Visible)
             Assert.False(game.Obstacle.Visible)
@@ -201,12 +223,22 @@ Public Class GameTests
             ShootEnemyAbove(game)
             RunOut(game.Timer5)
             game.Obstacle.Location = game.Avion.Location
+            game.Obstacle.Visible = True
             Press(game, Keys.Up)
             RunOut(game.Timer5)
             Assert.False(game.Timer5.Enabled)
             Assert.False(game.Explosion.Visible)
             Assert.True(game.Avion.Visible)
             Assert.Equal(New Point(350, 450), game.Avion.Location)
+
+            ' So does a crash in the middle of a hit's explosion.
+            ShootEnemyAbove(game)
+            Tick(game.Timer5, 12)
+            game.Obstacle.Location = game.Avion.Location
+            game.Obstacle.Visible = True
+            Press(game, Keys.Up)
+            RunOut(game.Timer5)
+            Assert.False(game.Explosion.Visible)
         End Using
     End Sub
 
